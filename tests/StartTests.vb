@@ -1,8 +1,10 @@
 Public Class StartTests
     <Fact>
     Sub MainWindowOpensWithClockNotesAndSavedAlarmState()
-        Global.TimeApp.My.Settings.Comment = "Buy eggs"
-        Global.TimeApp.My.Settings.AlarmON = "True"
+        Ui.OnMainThread(Sub()
+                            Global.TimeApp.My.Settings.Comment = "Buy eggs"
+                            Global.TimeApp.My.Settings.AlarmON = "True"
+                        End Sub)
         Dim started = Now
         Ui.RunApp(Sub(main)
                       Assert.Contains(main.Lab_Time.Text, {started.ToShortTimeString, Now.ToShortTimeString})
