@@ -40,8 +40,9 @@ Public Class Alarm
         End If
     End Sub
     Private Sub PB_Mup_Click(sender As Object, e As EventArgs) Handles PB_Mup.Click
-        ' Expects "HH:MM"; a missing colon or a non-numeric part makes the index or CInt throw.
+        ' Expects "HH:MM"; text without a colon or with a non-numeric part is left as it is.
         Dim TimeU() As String = Split(TB_AlarmTime.Text, ":")
+        If UBound(TimeU) < 1 OrElse Not IsNumeric(TimeU(1)) Then Exit Sub
         Dim up As Integer
         Dim upStr As String
         up = CInt(TimeU(1)) + 1
@@ -57,6 +58,7 @@ Public Class Alarm
     End Sub
     Private Sub PB_Mdown_Click(sender As Object, e As EventArgs) Handles PB_Mdown.Click
         Dim TimeD() As String = Split(TB_AlarmTime.Text, ":")
+        If UBound(TimeD) < 1 OrElse Not IsNumeric(TimeD(1)) Then Exit Sub
         Dim down As Integer
         Dim downStr As String
         down = CInt(TimeD(1)) - 1
@@ -73,6 +75,7 @@ Public Class Alarm
 
     Private Sub PB_Hup_Click(sender As Object, e As EventArgs) Handles PB_Hup.Click
         Dim TimeU() As String = Split(TB_AlarmTime.Text, ":")
+        If UBound(TimeU) < 1 OrElse Not IsNumeric(TimeU(0)) Then Exit Sub
         Dim upH As Integer
         Dim upHStr As String
         upH = CInt(TimeU(0)) + 1
@@ -88,6 +91,7 @@ Public Class Alarm
     End Sub
     Private Sub PB_Hdown_Click(sender As Object, e As EventArgs) Handles PB_Hdown.Click
         Dim TimeD() As String = Split(TB_AlarmTime.Text, ":")
+        If UBound(TimeD) < 1 OrElse Not IsNumeric(TimeD(0)) Then Exit Sub
         Dim downH As Integer
         Dim downHStr As String
         downH = CInt(TimeD(0)) - 1

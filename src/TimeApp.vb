@@ -3,6 +3,7 @@ Public Class TimeApp
     Public AlarmIsOn As Boolean
     Public AlarmTimerSet As String
     Public AlarmMessage As String
+    Private AlarmShown As Date
 
     Private Sub TimeApp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Texts are filled before SizeUpdater so centring uses the real label widths.
@@ -32,8 +33,9 @@ Public Class TimeApp
         Lab_Time.Text = Now.ToShortTimeString
 
         Lab_Date.Text = Now.ToShortDateString
-        ' Weeks are counted in 7-day blocks from 1 January. Day 8 gives ceiling(8 / 7) = 2.
-        Lab_KW.Text = "CW: " & Math.Ceiling(Now.DayOfYear / 7)
+        ' ISO 8601 week: the week's Thursday (Monday is day 0) lies in the n-th 7-day block from 1 January
+        ' of its year. Tuesday 15 December 2026 gives Thursday 17 December, day 351, so ceiling(351 / 7) = 51.
+        Lab_KW.Text = "CW: " & Math.Ceiling(Now.AddDays(3 - (Now.DayOfWeek + 6) Mod 7).DayOfYear / 7)
         Select Case Date.Now.DayOfWeek
 
             Case DayOfWeek.Sunday
@@ -90,8 +92,9 @@ Public Class TimeApp
         TimeUpdater()
         If AlarmIsOn = True Then
             ' Compared as text, so AlarmTimerSet must match the short-time format exactly. With
-            ' the 30 s timer, the same minute can match on two ticks in a row.
-            If Lab_Time.Text = AlarmTimerSet Then
+            ' the 30 s timer, the same minute can match on two ticks in a row: the second is skipped.
+            If Lab_Time.Text = AlarmTimerSet And Now > AlarmShown.AddMinutes(1) Then
+                AlarmShown = Now
                 AlarmMsg.Show()
             End If
         End If

@@ -43,6 +43,10 @@ Public Class AlarmTests
         Ui.RunApp(Sub(main)
                       Dim alarm = OpenAlarm(main)
                       Press(alarm, "12:30", (alarm.PB_Hup, "13:30"), (alarm.PB_Hdown, "12:30"), (alarm.PB_Mup, "12:31"), (alarm.PB_Mdown, "12:30"))
+                      ' Text without a colon or with a non-numeric part is left as it is.
+                      For Each typed In {"1230", "ab:cd"}
+                          Press(alarm, typed, (alarm.PB_Hup, typed), (alarm.PB_Hdown, typed), (alarm.PB_Mup, typed), (alarm.PB_Mdown, typed))
+                      Next
                   End Sub)
     End Sub
 

@@ -10,7 +10,10 @@ Public Class StartTests
                       Assert.Contains(main.Lab_Time.Text, {started.ToShortTimeString, Now.ToShortTimeString})
                       Assert.Equal(Now.ToShortDateString, main.Lab_Date.Text)
                       Assert.Equal(Now.DayOfWeek.ToString, main.Lab_Weekday_2.Text)
-                      Assert.Equal("CW: " & (Now.DayOfYear + 6) \ 7, main.Lab_KW.Text)
+                      ' ISO 8601 week: the framework's first-four-days rule, read on the week's Thursday, where it is exact.
+                      Dim thursday = Today.AddDays(3 - (Today.DayOfWeek + 6) Mod 7)
+                      Dim week = Globalization.CultureInfo.InvariantCulture.Calendar.GetWeekOfYear(thursday, Globalization.CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday)
+                      Assert.Equal("CW: " & week, main.Lab_KW.Text)
                       Assert.Equal("Buy eggs", main.TB_Comment.Text)
                       Assert.Equal(Global.TimeApp.My.Resources.FireAlarmIcon.Size, main.PB_Alarm.BackgroundImage.Size)
                   End Sub)
