@@ -58,29 +58,29 @@ Public Class TimeApp
 
 
     Sub SizeUpdater()
-        Dim DiagonalLenght As Long
+        Dim DiagonalLength As Long
         ' The outer size scales every font. For example, 300 x 500 gives a diagonal of 583, so the
         ' time font is CInt(583 / 13) = 45.
-        DiagonalLenght = Math.Sqrt(Height ^ 2 + Width ^ 2)
+        DiagonalLength = Math.Sqrt(Height ^ 2 + Width ^ 2)
 
         ' Each font is set before its position because the auto-sized labels change size with the
         ' font. The Tops below add up the heights of the labels above them.
-        Lab_Time.Font = New Drawing.Font("Verdana", CInt(DiagonalLenght / 13), FontStyle.Bold)
+        Lab_Time.Font = New Drawing.Font("Verdana", CInt(DiagonalLength / 13), FontStyle.Bold)
         Lab_Time.Left = Width / 2 - Lab_Time.Width / 2
 
-        Lab_Date.Font = New Drawing.Font("Verdana", CInt(DiagonalLenght / 32), FontStyle.Regular)
+        Lab_Date.Font = New Drawing.Font("Verdana", CInt(DiagonalLength / 32), FontStyle.Regular)
         Lab_Date.Top = 10 + PB_Alarm.Height + Lab_Time.Height + 10
         Lab_Date.Left = Width / 2 - Lab_Date.Width / 2
 
-        Lab_Weekday_2.Font = New Drawing.Font("Verdana", CInt(DiagonalLenght / 45), FontStyle.Bold)
+        Lab_Weekday_2.Font = New Drawing.Font("Verdana", CInt(DiagonalLength / 45), FontStyle.Bold)
         Lab_Weekday_2.Top = 10 + PB_Alarm.Height + Lab_Time.Height + Lab_Date.Height + 20
         Lab_Weekday_2.Left = Width / 2 - Lab_Weekday_2.Width / 2
 
-        Lab_KW.Font = New Drawing.Font("Verdana", CInt(DiagonalLenght / 60), FontStyle.Regular)
+        Lab_KW.Font = New Drawing.Font("Verdana", CInt(DiagonalLength / 60), FontStyle.Regular)
         Lab_KW.Top = 10 + PB_Alarm.Height + Lab_Time.Height + Lab_Date.Height + Lab_Weekday_2.Height + 30
         Lab_KW.Left = Width / 2 - Lab_KW.Width / 2
 
-        TB_Comment.Font = New Drawing.Font("Verdana", CInt(DiagonalLenght / 65), FontStyle.Regular)
+        TB_Comment.Font = New Drawing.Font("Verdana", CInt(DiagonalLength / 65), FontStyle.Regular)
         TB_Comment.Top = 10 + PB_Alarm.Height + Lab_Weekday_2.Height + Lab_Date.Height + 40 + Lab_Time.Height + Lab_KW.Height + 30
         TB_Comment.Height = Height - (10 + PB_Alarm.Height + 50 + Lab_Weekday_2.Height + 30 + Lab_Date.Height + Lab_Time.Height + Lab_KW.Height + Link_Website.Height + 50)
 
